@@ -1,0 +1,6 @@
+Namespace Puzzle
+Class MGame
+
+End Class
+
+End Namespace

@@ -1,0 +1,6 @@
+Namespace Puzzle
+Class MPuzzle
+
+End Class
+
+End Namespace
