@@ -29,6 +29,7 @@ Partial Public Class frmMain
         stpanClicksCount.Text = 0
         stpanGoodPoints.Text = 0
         stpanHelpTimer.Text = 0
+        iHelpUsedTimer = 0
     End Sub
     Private Sub openAllFolders(ByVal sFolder As String)
         Dim dirInfo As DirectoryInfo = New DirectoryInfo(sFolder)
@@ -43,8 +44,8 @@ Partial Public Class frmMain
                 If LCase(y.Name).EndsWith("wav") Or LCase(y.Name).EndsWith("mid") Or LCase(y.Name).EndsWith("mp3") Then
                     ' InStrRev is 1-based while Substring is 0-based. For "C:\Music\a.mp3" the
                     ' value 9 yields "a.mp3" and "C:\Music\" with its trailing backslash.
-                    iNameIndex = InStrRev(y.FullName, "\")
-                    conmnuMusicTrack.MenuItems.Add(y.FullName.Substring(iNameIndex))
+                    iNameIndex = InStrRev(y.FullName, Path.DirectorySeparatorChar)
+                    conmnuMusicTrack.MenuItems.Add(y.FullName.Substring(iNameIndex), AddressOf conmnuitmTrackClick)
                     lviTrackFile = New ListViewItem(y.FullName.Substring(iNameIndex))
                     lviTrackFile.SubItems.Add(y.FullName.Substring(0, iNameIndex))
                     lviTrackFile.SubItems.Add("No")
@@ -55,8 +56,8 @@ Partial Public Class frmMain
 
         For Each x As FileInfo In dirInfo.GetFiles ' Adding all files with wav,mid & mp3 extentions to list on current folder.
             If LCase(x.Name).EndsWith("wav") Or LCase(x.Name).EndsWith("mid") Or LCase(x.Name).EndsWith("mp3") Then
-                iNameIndex = InStrRev(x.FullName, "\")
-                conmnuMusicTrack.MenuItems.Add(x.FullName.Substring(iNameIndex))
+                iNameIndex = InStrRev(x.FullName, Path.DirectorySeparatorChar)
+                conmnuMusicTrack.MenuItems.Add(x.FullName.Substring(iNameIndex), AddressOf conmnuitmTrackClick)
                 lviTrackFile = New ListViewItem(x.FullName.Substring(iNameIndex))
                 lviTrackFile.SubItems.Add(x.FullName.Substring(0, iNameIndex))
                 lviTrackFile.SubItems.Add("No")
@@ -66,8 +67,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ResetBorderStyles()
-        For m As Integer = 0 To numRows.Value - 1
-            For n As Integer = 0 To numColumns.Value - 1
+        For m As Integer = 0 To iNormalGameSize - 1
+            For n As Integer = 0 To iNormalGameSize - 1
                 If BoardMatrix(m, n).BorderStyle = BorderStyle.FixedSingle Then
                     BoardMatrix(m, n).BorderStyle = BorderStyle.None
                 End If
@@ -114,7 +115,7 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub SaveHallOfFame()
         If lstHallOfFame.Items.Count = 0 Then Exit Sub
-        Dim swr As New StreamWriter(Application.StartupPath & "\Puzzle.hof")
+        Dim swr As New StreamWriter(Application.StartupPath & Path.DirectorySeparatorChar & "Puzzle.hof")
 
         swr.WriteLine(lstHallOfFame.Items.Count)
         For Each lvi As ListViewItem In lstHallOfFame.Items
@@ -127,8 +128,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LoadHallOfFame()
-        If Not System.IO.File.Exists(Application.StartupPath & "\Puzzle.hof") Then Exit Sub
-        Dim sr As New StreamReader(Application.StartupPath & "\Puzzle.hof")
+        If Not System.IO.File.Exists(Application.StartupPath & Path.DirectorySeparatorChar & "Puzzle.hof") Then Exit Sub
+        Dim sr As New StreamReader(Application.StartupPath & Path.DirectorySeparatorChar & "Puzzle.hof")
         ' A first line that is not a number makes CInt throw. Entries read below are appended to
         ' whatever the list already holds.
         Dim iFileRows As Integer = CInt(sr.ReadLine)
@@ -152,12 +153,12 @@ Partial Public Class frmMain
     ''' True or False, then the playlist count and two lines per track.
     ''' </summary>
     Private Sub SaveConfig()
-        Dim swr As New StreamWriter(Application.StartupPath & "\config.axi")
+        Dim swr As New StreamWriter(Application.StartupPath & Path.DirectorySeparatorChar & "config.axi")
 
         swr.WriteLine(lblListFilename.Text)
         swr.WriteLine(cmbGameDifficultLevel.Text)
         swr.WriteLine(rdbtnLevelsOrderNormal.Checked)
-        swr.WriteLine(bPlayMusic)
+        swr.WriteLine(chkInGameMusic.Checked)
         swr.WriteLine(chkMusicRandom.Checked)
         swr.WriteLine(chkSoundOn.Checked)
         swr.WriteLine(lstPlaylist.Items.Count)
@@ -170,7 +171,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LoadDefaultLevels()
-        Dim di As New DirectoryInfo(Application.StartupPath & "\Pictures")
+        Dim di As New DirectoryInfo(Application.StartupPath & Path.DirectorySeparatorChar & "Pictures")
         If Not di.Exists Then Exit Sub
         Dim lvi As ListViewItem
 
@@ -187,18 +188,18 @@ Partial Public Class frmMain
 
     Private Sub LoadConfig()
         ' Without a config file the level list comes from the Pictures folder.
-        If Not System.IO.File.Exists(Application.StartupPath & "\config.axi") Then
+        If Not System.IO.File.Exists(Application.StartupPath & Path.DirectorySeparatorChar & "config.axi") Then
             LoadDefaultLevels()
             Exit Sub
         End If
 
         Dim lvi As ListViewItem
         Dim iFileRows, iCounter As Integer
-        Dim fi As New System.IO.FileInfo(Application.StartupPath & "\config.axi")
+        Dim fi As New System.IO.FileInfo(Application.StartupPath & Path.DirectorySeparatorChar & "config.axi")
         ' A zero-length config returns before any level list is loaded.
         If fi.Length = 0 Then Exit Sub
 
-        Dim sr As New StreamReader(Application.StartupPath & "\config.axi")
+        Dim sr As New StreamReader(Application.StartupPath & Path.DirectorySeparatorChar & "config.axi")
 
         lblListFilename.Text = sr.ReadLine
         cmbGameDifficultLevel.Text = sr.ReadLine
@@ -264,8 +265,8 @@ Partial Public Class frmMain
 
             Dim myPen As New Pen(System.Drawing.Color.Black, 1)
 
-            For iRow = 0 To CInt(numRows.Value - 1)
-                For iColumn = 0 To CInt(numColumns.Value - 1)
+            For iRow = 0 To iNormalGameSize - 1
+                For iColumn = 0 To iNormalGameSize - 1
                     ' These four lines trace each tile's outline on the preview copy.
                     grp.DrawLine(myPen, BoardMatrix(iRow, iColumn).Left, BoardMatrix(iRow, iColumn).Top, BoardMatrix(iRow, iColumn).Left + BoardMatrix(iRow, iColumn).Width, BoardMatrix(iRow, iColumn).Top)
                     grp.DrawLine(myPen, BoardMatrix(iRow, iColumn).Left + BoardMatrix(iRow, iColumn).Width, BoardMatrix(iRow, iColumn).Top, BoardMatrix(iRow, iColumn).Left + BoardMatrix(iRow, iColumn).Width, BoardMatrix(iRow, iColumn).Top + BoardMatrix(iRow, iColumn).Height)
@@ -377,6 +378,72 @@ Partial Public Class frmMain
         While CheckForLevelFinished() = True
             Call InitBoard(iNormalGameSize, iNormalGameSize, sImageFilename)
         End While
+    End Sub
+
+    ''' <summary>
+    ''' State is "levelfinished", "finish" (the last level) or "gameover" (the time ran out).
+    ''' </summary>
+    Private Sub ShowGameOver(ByVal sState As String)
+        Dim iTimeBonus As Integer = 0
+
+        ResetLevelFinishedTitles()
+        ' Only a timed level finished in time earns the seconds left.
+        If tabGameStyle.SelectedIndex = 0 And sState <> "gameover" Then iTimeBonus = iLevelTimer
+        iLevelScore = stpanGoodPoints.Text * 10 - stpanBadPoints.Text * 5 + iTimeBonus - stpanHelpTimer.Text
+
+        lblLevelFinishedGood.Text = "Good: " & stpanGoodPoints.Text & " x 10 = " & stpanGoodPoints.Text * 10
+        lblLevelFinishedBad.Text = "Bad: " & stpanBadPoints.Text & " x -5 = " & stpanBadPoints.Text * -5
+        lblLevelFinishedClicks.Text = "Clicks: " & stpanClicksCount.Text
+        lblLevelFinishedTimeBonus.Text = "Time bonus: " & iTimeBonus
+        lblLevelFinishedHelp.Text = "Help: " & stpanHelpTimer.Text & " x -1 = " & -stpanHelpTimer.Text
+        lblLevelFinishedTotalScore.Text = "Total: " & iLevelScore
+
+        Select Case sState
+            Case "levelfinished"
+                lblLevelFinishedTitle.Text = "Level Finished !"
+            Case "finish"
+                lblLevelFinishedTitle.Text = "Game Finished !"
+            Case "gameover"
+                lblLevelFinishedTitle.Text = "Game Over !"
+        End Select
+
+        ' The name entry ends the game, and its score counts this level too.
+        lblScore.Text = stpanPlayerScore.Text + iLevelScore
+        panPlyerName.Visible = sState <> "levelfinished"
+        panLevelFinished.Visible = True
+        panLevelFinished.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' With "" it plays the next track of the playlist: the first not yet played, or a random one of
+    ''' those, starting over when all were played.
+    ''' </summary>
+    Private Sub StartMusic(ByVal sFile As String)
+        If sFile = "" Then
+            Dim lstNotPlayed As New List(Of ListViewItem)
+            For Each lviTrack As ListViewItem In lstPlaylist.Items
+                If lviTrack.SubItems(2).Text = "No" Then lstNotPlayed.Add(lviTrack)
+            Next
+            If lstNotPlayed.Count = 0 Then
+                For Each lviTrack As ListViewItem In lstPlaylist.Items
+                    lviTrack.SubItems(2).Text = "No"
+                    lstNotPlayed.Add(lviTrack)
+                Next
+            End If
+
+            Dim lviNext As ListViewItem = lstNotPlayed(0)
+            If chkMusicRandom.Checked Then lviNext = lstNotPlayed(CInt(Math.Floor(Rnd() * lstNotPlayed.Count)))
+            lviNext.SubItems(2).Text = "Yes"
+            sFile = lviNext.SubItems(1).Text & lviNext.Text
+        End If
+
+        MyApiVideo.OpenFile(sFile)
+        MyApiVideo.Volume = trkVolume.Value
+        MyApiVideo.Play()
+        lblPlayerTitle.Text = Path.GetFileName(sFile)
+        lblPlayerDuration.Text = TimeSpan.FromSeconds(Int(MyApiVideo.Duration)).ToString("m\:ss")
+        lblPlayerTime.Text = "0:00"
+        tmrMusicTimer.Enabled = True
     End Sub
 
     Private Sub ResetLevelFinishedTitles()

@@ -9,8 +9,8 @@ Partial Public Class frmMain
         Dim i, j As Integer
 
         'First clear the border
-        For j = 0 To System.Convert.ToInt32(numRows.Value)
-            For i = 0 To System.Convert.ToInt32(numColumns.Value)
+        For j = 0 To iNormalGameSize
+            For i = 0 To iNormalGameSize
                 BoardMatrix(j, i).BorderStyle = BorderStyle.None
             Next i
         Next j
@@ -408,7 +408,7 @@ Partial Public Class frmMain
         Next
 
         ' Browsing starts in the Pictures folder beside the executable.
-        sCurrentFolder = Application.StartupPath & "\Pictures"
+        sCurrentFolder = Application.StartupPath & Path.DirectorySeparatorChar & "Pictures"
         txtCurrentFolder.Text = sCurrentFolder
 
         btnAddFileToList.Image = btnAddSongToPlaylist.Image
@@ -468,10 +468,10 @@ Partial Public Class frmMain
         If lstLevels.FocusedItem.Text = ".." Then
             ' InStrRev is 1-based, so Substring(0, iTemp - 1) drops the last "\" and the name
             ' after it. "C:\Pics\Cats" gives iTemp 8 and becomes "C:\Pics".
-            iTemp = InStrRev(sCurrentFolder, "\")
+            iTemp = InStrRev(sCurrentFolder, Path.DirectorySeparatorChar)
             sCurrentFolder = sCurrentFolder.Substring(0, iTemp - 1)
         ElseIf lstLevels.FocusedItem.SubItems.Item(1).Text = "FOLDER" Then
-            sCurrentFolder = sCurrentFolder & "\" & lstLevels.FocusedItem.Text
+            sCurrentFolder = sCurrentFolder & Path.DirectorySeparatorChar & lstLevels.FocusedItem.Text
         End If
 
         txtCurrentFolder.Text = sCurrentFolder
@@ -524,10 +524,10 @@ Partial Public Class frmMain
                 ' InStrRev is 1-based, so Substring(iTemp) is the bare file name and Substring(0,
                 ' iTemp) is the folder with its trailing "\". For "C:\Music\a.mp3" iTemp is 9,
                 ' giving "a.mp3" and "C:\Music\".
-                iTemp = InStrRev(strTempStr, "\")
+                iTemp = InStrRev(strTempStr, Path.DirectorySeparatorChar)
                 ' The menu entry is added alongside the playlist row so the two indexes stay
                 ' aligned.
-                conmnuMusicTrack.MenuItems.Add(strTempStr.Substring(iTemp))
+                conmnuMusicTrack.MenuItems.Add(strTempStr.Substring(iTemp), AddressOf conmnuitmTrackClick)
 
                 liThisTrack = New ListViewItem(strTempStr.Substring(iTemp))
                 liThisTrack.SubItems.Add(strTempStr.Substring(0, iTemp))
@@ -600,6 +600,54 @@ Partial Public Class frmMain
 
     Private Sub btnSelectMusicTrack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectMusicTrack.Click
         conmnuMusicTrack.Show(sender, New Point(8, 8))
+    End Sub
+
+    Private Sub picCloseLevelFinished_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picCloseLevelFinished.Click
+        If panPlyerName.Visible = False Then
+            CloseLevelFinished(iLevelScore)
+            NextLevel()
+            Exit Sub
+        End If
+
+        ' The game is over: its score goes to the Hall of Fame.
+        Dim lviPlayer As New ListViewItem(lblScore.Text)
+        lviPlayer.SubItems.Add(txtPlayerName.Text)
+        lviPlayer.SubItems.Add(iGameLevel)
+        lviPlayer.SubItems.Add(Today.ToShortDateString)
+        lstHallOfFame.Items.Add(lviPlayer)
+        SaveHallOfFame()
+
+        StopGame()
+    End Sub
+
+    Private Sub btnClearHOF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearHOF.Click
+        If MsgBox("Are you sure you want to clear the Hall of Fame ?", MsgBoxStyle.YesNo, "Clear Hall of Fame") = 7 Then
+            Exit Sub
+        End If
+
+        ' SaveHallOfFame writes nothing for an empty list, so the saved file goes too.
+        lstHallOfFame.Items.Clear()
+        File.Delete(Application.StartupPath & Path.DirectorySeparatorChar & "Puzzle.hof")
+    End Sub
+
+    Private Sub tmrMusicTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMusicTimer.Tick
+        lblPlayerTime.Text = TimeSpan.FromSeconds(Int(MyApiVideo.Position)).ToString("m\:ss")
+        MyApiVideo.Volume = trkVolume.Value
+
+        If Not MyApiVideo.IsPlaying Then StartMusic("")
+    End Sub
+
+    Private Sub btnSkipMusicTrack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSkipMusicTrack.Click
+        StartMusic("")
+    End Sub
+
+    Private Sub btnStopMusic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStopMusic.Click
+        MyApiVideo.StopPlay()
+        tmrMusicTimer.Enabled = False
+    End Sub
+
+    Private Sub lstPlaylist_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstPlaylist.DoubleClick
+        StartMusic(lstPlaylist.FocusedItem.SubItems.Item(1).Text & lstPlaylist.FocusedItem.Text)
     End Sub
 
     Private Sub btnSetVolume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetVolume.Click

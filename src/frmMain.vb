@@ -37,6 +37,9 @@ Partial Public Class frmMain
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        ' The code lays the panels out in fixed pixels, so a wider system font must not scale the
+        ' controls inside them.
+        Me.AutoScale = False
     End Sub
 
     'Form overrides dispose to clean up the component list.
@@ -174,15 +177,22 @@ Partial Public Class frmMain
 
     Public iLevelTimer As Integer 'Stores the diffuclt level seconds timer
     Public iHelpUsedTimer As Integer 'Dermine when help is used how long use it
+    Private iLevelScore As Integer 'Total of the level shown in the level finished panel
 
     Private iNormalGameSize As Integer
     'Sub dealing the free play game settings
-    Private Structure BoardItem 'Structure to create a new board item
+    Private Class BoardItem 'A tile on the board
+        Inherits PictureBox
         Dim sLocation As String 'Item Path
         Dim bSolved As Boolean 'Item Solved State
         Dim sngXPosition As Single 'Item XPos
         Dim sngYPosition As Single 'Item YPos
-    End Structure
+        Public iIndex As Integer 'Slot whose slice of the picture the tile shows
+        Public bImported As Boolean 'Placed on the board
+        Public Sub New(ByVal bImported As Boolean)
+            Me.bImported = bImported
+        End Sub
+    End Class
     ''' <summary>
     ''' Stays Nothing until it is sized with ReDim. VB array bounds are inclusive, so ReDim
     ''' BoardMatrix(2, 3) gives 3 by 4 cells.
