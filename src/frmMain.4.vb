@@ -78,8 +78,6 @@ Partial Public Class frmMain
 
     Public Sub StopGame()
         Me.BackColor = SystemColors.Control
-        Me.Width = 840
-        Me.Height = 480
         picPreview.Width = 272
         picPreview.Height = 216
         panMenu.Visible = True

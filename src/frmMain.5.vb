@@ -231,6 +231,9 @@ Partial Public Class frmMain
             ' The clone keeps the name and path columns. The added "NO" becomes column 2, which
             ' btnStart_Click resets for each level.
             objItem2 = objItem.Clone()
+            ' Mono's clone keeps the selection, which would raise lstGameLevels' SelectedIndexChanged
+            ' on Add with no focused level.
+            objItem2.Selected = False
             objItem2.SubItems.Add("NO")
             fiInfo = New FileInfo(objItem.SubItems.Item(1).Text)
             ' The limit is 1,000,000 bytes, and the size shown divides by 1000. A 2,500,000-byte

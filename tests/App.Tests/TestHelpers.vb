@@ -79,6 +79,7 @@ Module TestHelpers
         f.txtCurrentFolder.Text = sFolder
         Raise(f.txtCurrentFolder, "KeyDown", New KeyEventArgs(Keys.Enter))
         For Each lvi As ListViewItem In f.lstLevels.Items
+            If lvi.Text = ".." Then Continue For
             lvi.Selected = True
             f.lstLevels.FocusedItem = lvi
         Next
