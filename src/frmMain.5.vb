@@ -450,7 +450,7 @@ Partial Public Class frmMain
         iHelpUsedTimer = iHelpUsedTimer + 1
     End Sub
 
-    Private Sub lstLevels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLevels.Click
+    Private Sub lstLevels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLevels.Click, lstLevels.SelectedIndexChanged
         If lstLevels.SelectedItems.Count < 1 Then
             Exit Sub
         End If
@@ -470,9 +470,9 @@ Partial Public Class frmMain
 
         If lstLevels.FocusedItem.Text = ".." Then
             ' InStrRev is 1-based, so Substring(0, iTemp - 1) drops the last "\" and the name
-            ' after it. "C:\Pics\Cats" gives iTemp 8 and becomes "C:\Pics".
+            ' after it. "C:\Pics\Cats" gives iTemp 8 and becomes "C:\Pics"; "/Pics" keeps its "/".
             iTemp = InStrRev(sCurrentFolder, Path.DirectorySeparatorChar)
-            sCurrentFolder = sCurrentFolder.Substring(0, iTemp - 1)
+            sCurrentFolder = sCurrentFolder.Substring(0, Math.Max(iTemp - 1, 1))
         ElseIf lstLevels.FocusedItem.SubItems.Item(1).Text = "FOLDER" Then
             sCurrentFolder = sCurrentFolder & Path.DirectorySeparatorChar & lstLevels.FocusedItem.Text
         End If
@@ -582,6 +582,8 @@ Partial Public Class frmMain
         End If
 
         For Each iKillerItem In lstPlaylist.SelectedItems
+            ' The track menu's entries stand in the playlist's order.
+            conmnuMusicTrack.MenuItems.RemoveAt(iKillerItem.Index)
             iKillerItem.Remove()
         Next
     End Sub

@@ -37,6 +37,11 @@ Module TestHelpers
         GetType(Control).GetMethod("On" & sEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, New Type() {e.GetType}, Nothing).Invoke(ctl, New Object() {e})
     End Sub
 
+    ''' <summary>Calls what a dialog of frmMain hands its answer to.</summary>
+    Public Sub CallAfterDialog(ByVal f As frmMain, ByVal sMethod As String, ByVal sPath As String)
+        GetType(frmMain).GetMethod(sMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {sPath})
+    End Sub
+
     Public Sub ClickOn(ByVal ctl As Control)
         Raise(ctl, "Click", EventArgs.Empty)
     End Sub
@@ -69,6 +74,26 @@ Module TestHelpers
         End Using
     End Sub
 
+    ''' <summary>A silent wave: 8000 one-byte samples a second.</summary>
+    Public Sub MakeWave(ByVal sFile As String, ByVal iSeconds As Integer)
+        Dim iBytes As Integer = 8000 * iSeconds
+        Using bw As New BinaryWriter(File.Create(sFile))
+            bw.Write("RIFF".ToCharArray) : bw.Write(36 + iBytes) : bw.Write("WAVEfmt ".ToCharArray) : bw.Write(16)
+            bw.Write(CShort(1)) : bw.Write(CShort(1)) : bw.Write(8000) : bw.Write(8000) : bw.Write(CShort(1)) : bw.Write(CShort(8))
+            bw.Write("data".ToCharArray) : bw.Write(iBytes) : bw.Write(New Byte(iBytes - 1) {})
+        End Using
+    End Sub
+
+    ''' <summary>Adds two waves to the playlist, each from a folder of its own: short.wav (1 s),
+    ''' then long.wav (3 s).</summary>
+    Public Sub AddTwoTracks(ByVal f As frmMain)
+        For Each kvTrack As KeyValuePair(Of String, Integer) In {New KeyValuePair(Of String, Integer)("short.wav", 1), New KeyValuePair(Of String, Integer)("long.wav", 3)}
+            Dim sFolder As String = NewFolder()
+            MakeWave(Path.Combine(sFolder, kvTrack.Key), kvTrack.Value)
+            CallAfterDialog(f, "openAllFolders", sFolder)
+        Next
+    End Sub
+
     ''' <summary>Browses the levels browser to a folder of pictures and adds them as the levels.</summary>
     Public Sub UsePicturesAsLevels(ByVal f As frmMain, ByVal ParamArray sNames() As String)
         Dim sFolder As String = NewFolder()
@@ -80,8 +105,8 @@ Module TestHelpers
         Raise(f.txtCurrentFolder, "KeyDown", New KeyEventArgs(Keys.Enter))
         For Each lvi As ListViewItem In f.lstLevels.Items
             If lvi.Text = ".." Then Continue For
-            lvi.Selected = True
             f.lstLevels.FocusedItem = lvi
+            lvi.Selected = True
         Next
         f.btnAddFileToList.PerformClick()
     End Sub
