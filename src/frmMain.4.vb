@@ -36,26 +36,16 @@ Partial Public Class frmMain
         Dim iNameIndex As Integer
         Dim lviTrackFile As ListViewItem
 
-        ' Each subfolder is scanned recursively, then its files are added here. The current
-        ' folder's own files follow after this loop.
+        ' Each subfolder is scanned recursively, which adds its files. The current folder's own
+        ' files follow after this loop.
         For Each x As DirectoryInfo In dirInfo.GetDirectories ' Recursive calling to scan all drives folders.
             Call openAllFolders(x.FullName)
-            For Each y As FileInfo In x.GetFiles ' Adding all files with wav,mid & mp3 extentions to list.
-                If LCase(y.Name).EndsWith("wav") Or LCase(y.Name).EndsWith("mid") Or LCase(y.Name).EndsWith("mp3") Then
-                    ' InStrRev is 1-based while Substring is 0-based. For "C:\Music\a.mp3" the
-                    ' value 9 yields "a.mp3" and "C:\Music\" with its trailing backslash.
-                    iNameIndex = InStrRev(y.FullName, Path.DirectorySeparatorChar)
-                    conmnuMusicTrack.MenuItems.Add(y.FullName.Substring(iNameIndex), AddressOf conmnuitmTrackClick)
-                    lviTrackFile = New ListViewItem(y.FullName.Substring(iNameIndex))
-                    lviTrackFile.SubItems.Add(y.FullName.Substring(0, iNameIndex))
-                    lviTrackFile.SubItems.Add("No")
-                    lstPlaylist.Items.Add(lviTrackFile)
-                End If
-            Next
         Next
 
         For Each x As FileInfo In dirInfo.GetFiles ' Adding all files with wav,mid & mp3 extentions to list on current folder.
             If LCase(x.Name).EndsWith("wav") Or LCase(x.Name).EndsWith("mid") Or LCase(x.Name).EndsWith("mp3") Then
+                ' InStrRev is 1-based while Substring is 0-based. For "C:\Music\a.mp3" the
+                ' value 9 yields "a.mp3" and "C:\Music\" with its trailing backslash.
                 iNameIndex = InStrRev(x.FullName, Path.DirectorySeparatorChar)
                 conmnuMusicTrack.MenuItems.Add(x.FullName.Substring(iNameIndex), AddressOf conmnuitmTrackClick)
                 lviTrackFile = New ListViewItem(x.FullName.Substring(iNameIndex))

@@ -8,11 +8,13 @@ Namespace Puzzle
 ''' </summary>
 Module TestHelpers
     Public ReadOnly StartupFolder As String = Application.StartupPath
+    Private ReadOnly TestFolders As String = Path.Combine(Path.GetTempPath, "puzzle-tests")
 
-    ''' <summary>Removes what an earlier test saved beside the program.</summary>
+    ''' <summary>Removes what an earlier test saved beside the program, and its folders.</summary>
     Public Sub ForgetSavedFiles()
         File.Delete(Path.Combine(StartupFolder, "config.axi"))
         File.Delete(Path.Combine(StartupFolder, "Puzzle.hof"))
+        If Directory.Exists(TestFolders) Then Directory.Delete(TestFolders, True)
     End Sub
 
     ''' <summary>Makes frmMain as the start does and shows it.</summary>
@@ -62,7 +64,7 @@ Module TestHelpers
 
     ''' <summary>A new empty folder under the temporary folder.</summary>
     Public Function NewFolder() As String
-        Dim sFolder As String = Path.Combine(Path.GetTempPath, Path.GetRandomFileName)
+        Dim sFolder As String = Path.Combine(TestFolders, Path.GetRandomFileName)
         Directory.CreateDirectory(sFolder)
         Return sFolder
     End Function
@@ -84,14 +86,14 @@ Module TestHelpers
         End Using
     End Sub
 
-    ''' <summary>Adds two waves to the playlist, each from a folder of its own: short.wav (1 s),
-    ''' then long.wav (3 s).</summary>
+    ''' <summary>Adds a folder to the playlist: long.wav (3 s), and short.wav (1 s) in a subfolder,
+    ''' which comes first.</summary>
     Public Sub AddTwoTracks(ByVal f As frmMain)
-        For Each kvTrack As KeyValuePair(Of String, Integer) In {New KeyValuePair(Of String, Integer)("short.wav", 1), New KeyValuePair(Of String, Integer)("long.wav", 3)}
-            Dim sFolder As String = NewFolder()
-            MakeWave(Path.Combine(sFolder, kvTrack.Key), kvTrack.Value)
-            CallAfterDialog(f, "openAllFolders", sFolder)
-        Next
+        Dim sFolder As String = NewFolder()
+        Directory.CreateDirectory(Path.Combine(sFolder, "sub"))
+        MakeWave(Path.Combine(sFolder, "sub", "short.wav"), 1)
+        MakeWave(Path.Combine(sFolder, "long.wav"), 3)
+        CallAfterDialog(f, "openAllFolders", sFolder)
     End Sub
 
     ''' <summary>Browses the levels browser to a folder of pictures and adds them as the levels.</summary>
