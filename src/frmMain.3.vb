@@ -932,7 +932,7 @@ Partial Public Class frmMain
         Me.lblPlayerTime.ForeColor = System.Drawing.Color.White
         Me.lblPlayerTime.Location = New System.Drawing.Point(232, 2)
         Me.lblPlayerTime.Name = "lblPlayerTime"
-        Me.lblPlayerTime.Size = New System.Drawing.Size(56, 16)
+        Me.lblPlayerTime.Size = New System.Drawing.Size(56, 23)
         Me.lblPlayerTime.TabIndex = 3
         Me.lblPlayerTime.Text = "0:00"
         Me.lblPlayerTime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -943,7 +943,7 @@ Partial Public Class frmMain
         Me.lblPlayerDuration.ForeColor = System.Drawing.Color.White
         Me.lblPlayerDuration.Location = New System.Drawing.Point(304, 2)
         Me.lblPlayerDuration.Name = "lblPlayerDuration"
-        Me.lblPlayerDuration.Size = New System.Drawing.Size(56, 16)
+        Me.lblPlayerDuration.Size = New System.Drawing.Size(56, 23)
         Me.lblPlayerDuration.TabIndex = 3
         Me.lblPlayerDuration.Text = "0:00"
         Me.lblPlayerDuration.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -954,7 +954,7 @@ Partial Public Class frmMain
         Me.lblT19.ForeColor = System.Drawing.Color.White
         Me.lblT19.Location = New System.Drawing.Point(288, 2)
         Me.lblT19.Name = "lblT19"
-        Me.lblT19.Size = New System.Drawing.Size(16, 16)
+        Me.lblT19.Size = New System.Drawing.Size(16, 23)
         Me.lblT19.TabIndex = 3
         Me.lblT19.Text = "/"
         Me.lblT19.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
