@@ -474,7 +474,7 @@ Partial Public Class frmMain
             iTemp = InStrRev(sCurrentFolder, Path.DirectorySeparatorChar)
             sCurrentFolder = sCurrentFolder.Substring(0, Math.Max(iTemp - 1, 1))
         ElseIf lstLevels.FocusedItem.SubItems.Item(1).Text = "FOLDER" Then
-            sCurrentFolder = sCurrentFolder & Path.DirectorySeparatorChar & lstLevels.FocusedItem.Text
+            sCurrentFolder = Path.Combine(sCurrentFolder, lstLevels.FocusedItem.Text)
         End If
 
         txtCurrentFolder.Text = sCurrentFolder

@@ -37,9 +37,11 @@ Public Class MenuTests
         DoubleClickRow(f.lstLevels, "..")
         Assert.Equal(sFolder, f.txtCurrentFolder.Text)
 
-        ' Going up from a folder under the root stops at the root.
-        f.txtCurrentFolder.Text = "/home"
+        ' From the root into a folder, and up again to the root.
+        f.txtCurrentFolder.Text = "/"
         Raise(f.txtCurrentFolder, "KeyDown", New KeyEventArgs(Keys.Enter))
+        DoubleClickRow(f.lstLevels, "home")
+        Assert.Equal("/home", f.txtCurrentFolder.Text)
         DoubleClickRow(f.lstLevels, "..")
         Assert.Equal("/", f.txtCurrentFolder.Text)
         f.Close()
