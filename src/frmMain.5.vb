@@ -450,7 +450,7 @@ Partial Public Class frmMain
         iHelpUsedTimer = iHelpUsedTimer + 1
     End Sub
 
-    Private Sub lstLevels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLevels.Click, lstLevels.SelectedIndexChanged
+    Private Sub lstLevels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLevels.Click, lstLevels.SelectedIndexChanged, lstLevels.KeyUp
         If lstLevels.SelectedItems.Count < 1 Then
             Exit Sub
         End If

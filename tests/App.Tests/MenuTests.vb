@@ -29,9 +29,11 @@ Public Class MenuTests
         Assert.Equal(Path.Combine(sFolder, "inner"), f.txtCurrentFolder.Text)
         Assert.Equal({"..", "cat"}, Rows(f.lstLevels))
 
-        ' A picture chosen without a click, as with the keyboard, shows too.
-        f.lstLevels.FocusedItem = f.lstLevels.Items(1)
+        ' A picture chosen with the keyboard shows too: Mono moves the focus after the selection.
+        f.lstLevels.FocusedItem = f.lstLevels.Items(0)
         f.lstLevels.Items(1).Selected = True
+        f.lstLevels.FocusedItem = f.lstLevels.Items(1)
+        Raise(f.lstLevels, "KeyUp", New KeyEventArgs(Keys.Down))
         Assert.NotNull(f.picPreview.Image)
 
         DoubleClickRow(f.lstLevels, "..")
