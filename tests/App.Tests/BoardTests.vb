@@ -4,16 +4,9 @@ Public Class BoardTests
         ForgetSavedFiles()
     End Sub
 
-    Private Function NewGame() As frmMain
-        Dim f As frmMain = NewMainForm()
-        UsePicturesAsLevels(f, "one.bmp", "two.bmp")
-        f.btnStart.PerformClick()
-        Return f
-    End Function
-
     <Fact>
     Public Sub NormalGameStartsAShuffledTimedThreeByThreeBoard()
-        Dim f As frmMain = NewGame()
+        Dim f As frmMain = NewGame("one.bmp", "two.bmp")
         Dim dicTiles As Dictionary(Of Integer, Object) = TilesBySlot(f)
 
         Assert.Equal(9, dicTiles.Count)
@@ -26,7 +19,7 @@ Public Class BoardTests
 
     <Fact>
     Public Sub ATileClickedOnItsOwnSlotIsAGoodMoveAndAnyOtherSlotABadOne()
-        Dim f As frmMain = NewGame()
+        Dim f As frmMain = NewGame("one.bmp", "two.bmp")
         Dim dicTiles As Dictionary(Of Integer, Object) = TilesBySlot(f)
         Dim tileOff As Object = dicTiles.First(Function(kv) kv.Value.iIndex <> kv.Key).Value
         Dim iOwnSlot As Integer = tileOff.iIndex
@@ -48,7 +41,7 @@ Public Class BoardTests
 
     <Fact>
     Public Sub HelpCoversTheBoardWhileItsTimerCounts()
-        Dim f As frmMain = NewGame()
+        Dim f As frmMain = NewGame("one.bmp", "two.bmp")
 
         f.btnShowPreview.PerformClick()
         Assert.True(f.picHelpPicture.Visible)
@@ -66,7 +59,7 @@ Public Class BoardTests
 
     <Fact>
     Public Sub PauseHidesTheBoardAndStopsTheClock()
-        Dim f As frmMain = NewGame()
+        Dim f As frmMain = NewGame("one.bmp", "two.bmp")
 
         f.btnPauseGame.PerformClick()
         Assert.False(f.pBoard.Visible)

@@ -6,9 +6,7 @@ Public Class GameOverTests
 
     <Fact>
     Public Sub ASolvedLevelShowsItsScoreAndNextStartsTheNextLevel()
-        Dim f As frmMain = NewMainForm()
-        UsePicturesAsLevels(f, "one.bmp", "two.bmp")
-        f.btnStart.PerformClick()
+        Dim f As frmMain = NewGame("one.bmp", "two.bmp")
         Dim dicTiles As Dictionary(Of Integer, Object) = TilesBySlot(f)
         Dim tileOff As Object = dicTiles.First(Function(kv) kv.Value.iIndex <> kv.Key).Value
         ClickOn(tileOff)
@@ -44,9 +42,7 @@ Public Class GameOverTests
 
     <Fact>
     Public Sub TheLastLevelAsksTheNameForTheHallOfFameThatTheNextStartLoads()
-        Dim f As frmMain = NewMainForm()
-        UsePicturesAsLevels(f, "one.bmp")
-        f.btnStart.PerformClick()
+        Dim f As frmMain = NewGame("one.bmp")
         SolveBoard(f)
 
         Assert.Equal("Game Finished !", f.lblLevelFinishedTitle.Text)
@@ -68,9 +64,7 @@ Public Class GameOverTests
 
     <Fact>
     Public Sub TheLevelTimeRunningOutEndsTheGameWithoutTimeBonus()
-        Dim f As frmMain = NewMainForm()
-        UsePicturesAsLevels(f, "one.bmp", "two.bmp")
-        f.btnStart.PerformClick()
+        Dim f As frmMain = NewGame("one.bmp", "two.bmp")
         f.iLevelTimer = 1
         Pump(1600)
 

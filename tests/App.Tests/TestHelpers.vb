@@ -113,6 +113,14 @@ Module TestHelpers
         f.btnAddFileToList.PerformClick()
     End Sub
 
+    ''' <summary>Starts a game on levels made of new pictures of the given names.</summary>
+    Public Function NewGame(ByVal ParamArray sNames() As String) As frmMain
+        Dim f As frmMain = NewMainForm()
+        UsePicturesAsLevels(f, sNames)
+        f.btnStart.PerformClick()
+        Return f
+    End Function
+
     ''' <summary>The board's tiles, by the slot (column * size + row + 1) each one stands on.</summary>
     Public Function TilesBySlot(ByVal f As frmMain) As Dictionary(Of Integer, Object)
         Dim iSize As Integer = CInt(Math.Sqrt(f.pBoard.Controls.Count))
