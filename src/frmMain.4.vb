@@ -84,6 +84,7 @@ Partial Public Class frmMain
 
         If picHelpPicture.Visible = True Then
             picHelpPicture.Visible = False
+            tmrUsingHelp.Enabled = False
         End If
 
         ToolTip1.SetToolTip(btnStart, "Start a new game")

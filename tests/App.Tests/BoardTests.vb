@@ -54,6 +54,11 @@ Public Class BoardTests
         f.btnShowPreview.PerformClick()
         Assert.False(f.picHelpPicture.Visible)
         Assert.False(f.tmrUsingHelp.Enabled)
+
+        ' Stopping the game with the help open stops its timer too.
+        f.btnShowPreview.PerformClick()
+        f.StopGame()
+        Assert.False(f.tmrUsingHelp.Enabled)
         f.Close()
     End Sub
 
