@@ -373,18 +373,21 @@ Partial Public Class frmMain
     ''' State is "levelfinished", "finish" (the last level) or "gameover" (the time ran out).
     ''' </summary>
     Private Sub ShowGameOver(ByVal sState As String)
+        Dim iGood As Integer = stpanGoodPoints.Text * 10
+        Dim iBad As Integer = stpanBadPoints.Text * -5
+        Dim iHelp As Integer = stpanHelpTimer.Text * -1
         Dim iTimeBonus As Integer = 0
 
         ResetLevelFinishedTitles()
         ' Only a timed level finished in time earns the seconds left.
         If tabGameStyle.SelectedIndex = 0 And sState <> "gameover" Then iTimeBonus = iLevelTimer
-        iLevelScore = stpanGoodPoints.Text * 10 - stpanBadPoints.Text * 5 + iTimeBonus - stpanHelpTimer.Text
+        iLevelScore = iGood + iBad + iTimeBonus + iHelp
 
-        lblLevelFinishedGood.Text = "Good: " & stpanGoodPoints.Text & " x 10 = " & stpanGoodPoints.Text * 10
-        lblLevelFinishedBad.Text = "Bad: " & stpanBadPoints.Text & " x -5 = " & stpanBadPoints.Text * -5
+        lblLevelFinishedGood.Text = "Good: " & stpanGoodPoints.Text & " x 10 = " & iGood
+        lblLevelFinishedBad.Text = "Bad: " & stpanBadPoints.Text & " x -5 = " & iBad
         lblLevelFinishedClicks.Text = "Clicks: " & stpanClicksCount.Text
         lblLevelFinishedTimeBonus.Text = "Time bonus: " & iTimeBonus
-        lblLevelFinishedHelp.Text = "Help: " & stpanHelpTimer.Text & " x -1 = " & -stpanHelpTimer.Text
+        lblLevelFinishedHelp.Text = "Help: " & stpanHelpTimer.Text & " x -1 = " & iHelp
         lblLevelFinishedTotalScore.Text = "Total: " & iLevelScore
 
         Select Case sState
