@@ -21,8 +21,7 @@ Public Class MenuTests
         Directory.CreateDirectory(Path.Combine(sFolder, "inner"))
         MakePicture(Path.Combine(sFolder, "inner", "cat.jpg"))
         File.WriteAllText(Path.Combine(sFolder, "notes.txt"), "not a picture")
-        f.txtCurrentFolder.Text = sFolder
-        Raise(f.txtCurrentFolder, "KeyDown", New KeyEventArgs(Keys.Enter))
+        BrowseTo(f, sFolder)
         Assert.Equal({"..", "inner"}, Rows(f.lstLevels))
 
         DoubleClickRow(f.lstLevels, "inner")
@@ -40,8 +39,7 @@ Public Class MenuTests
         Assert.Equal(sFolder, f.txtCurrentFolder.Text)
 
         ' From the root into a folder, and up again to the root.
-        f.txtCurrentFolder.Text = "/"
-        Raise(f.txtCurrentFolder, "KeyDown", New KeyEventArgs(Keys.Enter))
+        BrowseTo(f, "/")
         DoubleClickRow(f.lstLevels, "home")
         Assert.Equal("/home", f.txtCurrentFolder.Text)
         DoubleClickRow(f.lstLevels, "..")
@@ -84,8 +82,7 @@ Public Class MenuTests
         Using bmp As New Bitmap(700, 500)
             bmp.Save(Path.Combine(sFolder, "big.bmp"), Imaging.ImageFormat.Bmp)
         End Using
-        f.txtCurrentFolder.Text = sFolder
-        Raise(f.txtCurrentFolder, "KeyDown", New KeyEventArgs(Keys.Enter))
+        BrowseTo(f, sFolder)
         f.lstLevels.FocusedItem = f.lstLevels.Items(1)
         f.lstLevels.Items(1).Selected = True
 

@@ -96,6 +96,12 @@ Module TestHelpers
         CallAfterDialog(f, "openAllFolders", sFolder)
     End Sub
 
+    ''' <summary>Types a folder into the levels browser's box and presses Enter.</summary>
+    Public Sub BrowseTo(ByVal f As frmMain, ByVal sFolder As String)
+        f.txtCurrentFolder.Text = sFolder
+        Raise(f.txtCurrentFolder, "KeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
     ''' <summary>Browses the levels browser to a folder of pictures and adds them as the levels.</summary>
     Public Sub UsePicturesAsLevels(ByVal f As frmMain, ByVal ParamArray sNames() As String)
         Dim sFolder As String = NewFolder()
@@ -103,8 +109,7 @@ Module TestHelpers
             MakePicture(Path.Combine(sFolder, sName))
         Next
         f.lstGameLevels.Items.Clear()
-        f.txtCurrentFolder.Text = sFolder
-        Raise(f.txtCurrentFolder, "KeyDown", New KeyEventArgs(Keys.Enter))
+        BrowseTo(f, sFolder)
         For Each lvi As ListViewItem In f.lstLevels.Items
             If lvi.Text = ".." Then Continue For
             f.lstLevels.FocusedItem = lvi
