@@ -30,7 +30,7 @@ Namespace MyDlls.PlayerDLL
                         End If
                         Dim lNext As Long = br.BaseStream.Position + iSize + (iSize And 1)
                         If sChunk = "fmt " Then
-                            br.ReadInt32()
+                            br.ReadInt64()
                             iBytesPerSecond = br.ReadInt32()
                         End If
                         br.BaseStream.Position = lNext

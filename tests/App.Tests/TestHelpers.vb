@@ -76,12 +76,12 @@ Module TestHelpers
         End Using
     End Sub
 
-    ''' <summary>A silent wave: 8000 one-byte samples a second.</summary>
+    ''' <summary>A silent wave: 8000 two-byte samples a second, so its byte rate is not its sample rate.</summary>
     Public Sub MakeWave(ByVal sFile As String, ByVal iSeconds As Integer)
-        Dim iBytes As Integer = 8000 * iSeconds
+        Dim iBytes As Integer = 16000 * iSeconds
         Using bw As New BinaryWriter(File.Create(sFile))
             bw.Write("RIFF".ToCharArray) : bw.Write(36 + iBytes) : bw.Write("WAVEfmt ".ToCharArray) : bw.Write(16)
-            bw.Write(CShort(1)) : bw.Write(CShort(1)) : bw.Write(8000) : bw.Write(8000) : bw.Write(CShort(1)) : bw.Write(CShort(8))
+            bw.Write(CShort(1)) : bw.Write(CShort(1)) : bw.Write(8000) : bw.Write(16000) : bw.Write(CShort(2)) : bw.Write(CShort(16))
             bw.Write("data".ToCharArray) : bw.Write(iBytes) : bw.Write(New Byte(iBytes - 1) {})
         End Using
     End Sub
