@@ -128,6 +128,7 @@ Partial Public Class frmMain
         stpanClicksCount.Text = 0
         stpanGoodPoints.Text = 0
         stpanPlayerScore.Text = 0
+        stpanHelpTimer.Text = 0
 
         iGameLevel = 0
         iHelpUsedTimer = 0

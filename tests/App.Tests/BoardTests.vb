@@ -59,6 +59,11 @@ Public Class BoardTests
         f.btnShowPreview.PerformClick()
         f.StopGame()
         Assert.False(f.tmrUsingHelp.Enabled)
+
+        ' The next game's level, solved without help, pays nothing for the last game's help.
+        f.btnStart.PerformClick()
+        SolveBoard(f)
+        Assert.Equal("Help: 0 x -1 = 0", f.lblLevelFinishedHelp.Text)
         f.Close()
     End Sub
 
