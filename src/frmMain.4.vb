@@ -264,6 +264,8 @@ Partial Public Class frmMain
                 Next
             Next
             grp.Dispose()
+            myPen.Dispose()
+            If picHelpPicture.Image IsNot Nothing Then picHelpPicture.Image.Dispose()
             picHelpPicture.Image = bmp
 
             With picHelpPicture
@@ -310,25 +312,25 @@ Partial Public Class frmMain
         Dim lvi As ListViewItem
         Dim iFileRows, i As Integer
 
-        Dim sr As New StreamReader(sFilename)
-        iFileRows = CInt(sr.ReadLine)
-        ' The count is read before clearing, so a file whose first line is not a number throws and
-        ' leaves the current list intact.
-        lstGameLevels.Items.Clear()
-        For i = 1 To iFileRows
-            lvi = New ListViewItem(sr.ReadLine)
-            lvi.SubItems.Add(sr.ReadLine)
-            ' Every opened level starts unplayed, since NextLevel looks for NO.
-            lvi.SubItems.Add("NO")
-            lstGameLevels.Items.Add(lvi)
-        Next
+        Using sr As New StreamReader(sFilename)
+            iFileRows = CInt(sr.ReadLine)
+            ' The count is read before clearing, so a file whose first line is not a number throws,
+            ' is closed and leaves the current list intact.
+            lstGameLevels.Items.Clear()
+            For i = 1 To iFileRows
+                lvi = New ListViewItem(sr.ReadLine)
+                lvi.SubItems.Add(sr.ReadLine)
+                ' Every opened level starts unplayed, since NextLevel looks for NO.
+                lvi.SubItems.Add("NO")
+                lstGameLevels.Items.Add(lvi)
+            Next
 
-        btnNewList.Enabled = True
-        btnRemoveFileFromList.Enabled = True
-        btnSaveList.Enabled = True
-        lblListFilename.Text = sFilename
+            btnNewList.Enabled = True
+            btnRemoveFileFromList.Enabled = True
+            btnSaveList.Enabled = True
+            lblListFilename.Text = sFilename
 
-        sr.Close()
+        End Using
     End Sub
 
     Public Sub NextLevel()
@@ -469,7 +471,9 @@ Partial Public Class frmMain
         iBoardCTR = 0
         Dim piformat As PixelFormat
         piformat = newBitmap.PixelFormat
-        pBoard.CreateGraphics().Clear(pBoard.BackColor)
+        Using grpBoard As Graphics = pBoard.CreateGraphics()
+            grpBoard.Clear(pBoard.BackColor)
+        End Using
         pBoard.Controls.Clear()
 
         ' VB upper bounds are inclusive, so the matrix holds one spare row and column. The fill
@@ -582,11 +586,11 @@ Partial Public Class frmMain
         Dim cHeader As New ColumnHeader
         cHeader.Text = "Levels Count"
         cHeader.Width = lstLevels.Width - colTitle.Width - 20
-        lstLevels.Columns.Add(cHeader)
+        If lstLevels.Columns.Count = 1 Then lstLevels.Columns.Add(cHeader)
 
         lstLevels.Items.Clear()
-        ' Root paths such as "C:\" are 3 characters long, so they get no ".." entry.
-        If Len(sCurrentFolder) > 4 Then
+        ' Root paths such as "C:\" or "/" get no ".." entry.
+        If Len(sCurrentFolder) > Len(Path.GetPathRoot(sCurrentFolder)) Then
             Dim lviitem As New ListViewItem("..")
             lviitem.SubItems.Add("..")
             lstLevels.Items.Add(lviitem)

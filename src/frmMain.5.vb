@@ -229,6 +229,8 @@ Partial Public Class frmMain
 
 
         For Each objItem In lstLevels.SelectedItems
+            ' Folder rows and ".." carry no file to add.
+            If Not File.Exists(objItem.SubItems.Item(1).Text) Then Continue For
             ' The clone keeps the name and path columns. The added "NO" becomes column 2, which
             ' btnStart_Click resets for each level.
             objItem2 = objItem.Clone()
@@ -246,7 +248,7 @@ Partial Public Class frmMain
                 ' only this file.
                 Select Case iResult
                     Case MsgBoxResult.No
-                        Exit Sub
+                        Exit For
                     Case MsgBoxResult.Yes
                         lstGameLevels.Items.Add(objItem2)
                 End Select
@@ -273,7 +275,7 @@ Partial Public Class frmMain
             sfdSaveList.FileName = lblListFilename.Text
         End If
 
-        sfdSaveList.ShowDialog()
+        If sfdSaveList.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
         If sfdSaveList.FileName = "" Then
             Exit Sub
@@ -458,6 +460,7 @@ Partial Public Class frmMain
 
         ' A preview is loaded only for an existing file row, never for ".." or folder rows.
         If Not lstLevels.Items.Item(0).Text = "FOLDER" And Not lstLevels.FocusedItem.Text = ".." And File.Exists(lstLevels.FocusedItem.SubItems.Item(1).Text) Then
+            If picPreview.Image IsNot Nothing Then picPreview.Image.Dispose()
             picPreview.Image = Image.FromFile(lstLevels.FocusedItem.SubItems.Item(1).Text)
         End If
     End Sub
@@ -484,8 +487,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub lstGameLevels_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstGameLevels.SelectedIndexChanged
-        ' The preview changes only when at most one level is selected.
-        If lstGameLevels.SelectedItems.Count > 1 Then
+        ' The preview changes only when one level is selected.
+        If lstGameLevels.SelectedItems.Count <> 1 Then
             Exit Sub
         End If
 

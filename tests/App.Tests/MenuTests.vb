@@ -44,6 +44,8 @@ Public Class MenuTests
         Assert.Equal("/home", f.txtCurrentFolder.Text)
         DoubleClickRow(f.lstLevels, "..")
         Assert.Equal("/", f.txtCurrentFolder.Text)
+        ' Each folder shown keeps the one column it was given.
+        Assert.Equal(2, f.lstLevels.Columns.Count)
         f.Close()
     End Sub
 
@@ -62,6 +64,9 @@ Public Class MenuTests
         AnswerMessageBox(DialogResult.Yes)
         Raise(f.lstGameLevels, "KeyDown", New KeyEventArgs(Keys.Delete))
         Assert.Equal({sLevels(1)}, Rows(f.lstGameLevels))
+        ' Cancelled in the save dialog, which offers the list's file name, the list isn't saved.
+        AnswerMessageBox(DialogResult.Cancel)
+        f.btnSaveList.PerformClick()
 
         AnswerMessageBox(DialogResult.Yes)
         f.btnNewList.PerformClick()
@@ -72,6 +77,16 @@ Public Class MenuTests
         Assert.Equal(sLevels, Rows(f.lstGameLevels))
         Assert.Equal(sList, f.lblListFilename.Text)
         Assert.True(f.btnSaveList.Enabled)
+
+        ' Every level selected and deleted leaves no selection to preview.
+        f.lstGameLevels.FocusedItem = f.lstGameLevels.Items(0)
+        For Each lvi As ListViewItem In f.lstGameLevels.Items
+            lvi.Selected = True
+        Next
+        AnswerMessageBox(DialogResult.Yes)
+        Raise(f.lstGameLevels, "KeyDown", New KeyEventArgs(Keys.Delete))
+        Assert.Empty(f.lstGameLevels.Items)
+        Assert.False(f.btnSaveList.Enabled)
         f.Close()
     End Sub
 
@@ -82,9 +97,13 @@ Public Class MenuTests
         Using bmp As New Bitmap(700, 500)
             bmp.Save(Path.Combine(sFolder, "big.bmp"), Imaging.ImageFormat.Bmp)
         End Using
+        Directory.CreateDirectory(Path.Combine(sFolder, "inner"))
         BrowseTo(f, sFolder)
+        ' The folder row selected with the picture is passed over.
+        Assert.Equal({"..", "inner", "big"}, Rows(f.lstLevels))
         f.lstLevels.FocusedItem = f.lstLevels.Items(1)
         f.lstLevels.Items(1).Selected = True
+        f.lstLevels.Items(2).Selected = True
 
         AnswerMessageBox(DialogResult.Cancel)
         f.btnAddFileToList.PerformClick()
