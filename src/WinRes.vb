@@ -14,8 +14,8 @@ Public Class WinRes
   ''' This overload takes waveform bytes, meant to be used with SND_MEMORY.
   ''' </summary>
   Public Declare Auto Function PlaySound Lib "winmm.dll" Alias "PlaySound" _
-(ByVal resource() As Byte, ByVal hModule As IntPtr, ByVal dwFlags As Long) _
-As Long
+(ByVal resource() As Byte, ByVal hModule As IntPtr, ByVal dwFlags As Integer) _
+As Integer
   ''' <summary>
   ''' VBByRefStr passes the string as a writable buffer. This overload takes a file name or an
   ''' alias, according to the flags.
@@ -23,7 +23,7 @@ As Long
   Public Declare Auto Function PlaySound Lib "winmm.dll" Alias "PlaySound" _
 (<MarshalAs(UnmanagedType.VBByRefStr)> _
 ByRef soundName As String, ByVal hModule As IntPtr, _
-ByVal dwFlags As Long) As Long
+ByVal dwFlags As Integer) As Integer
   'Sound files may be identified by name, filename, or registry entry,
   ' depending on the specified flags. The maximum length, including the 
   ' null terminator, is 256 characters.

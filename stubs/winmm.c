@@ -10,7 +10,7 @@
 
 #define SND_MEMORY 0x4
 
-long PlaySound(const void *sound, void *module, long flags)
+int PlaySound(const void *sound, void *module, unsigned int flags)
 {
     const unsigned char *wave = sound;
     unsigned long size = 0;
