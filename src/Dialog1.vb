@@ -8,7 +8,7 @@ Public Class Dialog1
     Dim top_pic As String() = New String(9) {}
     Dim pic As PictureBox() = New PictureBox(9) {}
     ''' <summary>
-    ''' Selected_Picture is Nothing and i is 0 until one of the nine pictures is clicked.
+    ''' Picture1 is selected (i is 1) when the dialog loads with none chosen yet.
     ''' </summary>
     Public Selected_Picture As PictureBox
     Const x = 9
@@ -39,6 +39,7 @@ Public Class Dialog1
         pic(7) = Picture7
         pic(8) = Picture8
         pic(9) = Picture9
+        If Selected_Picture Is Nothing Then Picture1_Click(Picture1, EventArgs.Empty)
 
         If System.IO.File.Exists(text_file) Then
             For j As Integer = 1 To 9
@@ -154,7 +155,14 @@ Public Class Dialog1
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
-        Selected_Picture.Image = New System.Drawing.Bitmap(OpenFileDialog1.FileName)
+        Try
+            Selected_Picture.Image = New System.Drawing.Bitmap(OpenFileDialog1.FileName)
+        Catch ex As Exception
+            ' A file that is not a picture leaves the dialog open for another pick.
+            MsgBox(OpenFileDialog1.FileName & " is not a picture.", MsgBoxStyle.Exclamation)
+            e.Cancel = True
+            Exit Sub
+        End Try
         ch(i) = OpenFileDialog1.FileName
         For j As Integer = 1 To 9
             Try
@@ -218,6 +226,7 @@ Public Class Dialog1
                 ' ch is reloaded from the default section, so the nine boxes show the defaults
                 ' again.
                 ch(j) = get_val(System.IO.File.ReadAllText(text_file), "Begin_Default_picture" & j & ":", ":End_Default_picture" & j)
+                top_pic(j) = ch(j)
                 Try
                     pic(j).Image = New System.Drawing.Bitmap(get_val(System.IO.File.ReadAllText(text_file), "Begin_Default_picture" & j & ":", ":End_Default_picture" & j).ToString())
                 Catch ex As Exception
@@ -227,7 +236,7 @@ Public Class Dialog1
             If (System.IO.File.Exists(text_file)) Then
                 System.IO.File.Delete(text_file)
             End If
-            ' Both sections are written from top_pic, the defaults last read from the file.
+            ' Both sections are written from top_pic, the defaults just read from the file.
             System.IO.File.AppendAllText(text_file, "Begin_picture1:" & top_pic(1) & ":End_picture1" & vbCrLf & "Begin_picture2:" & top_pic(2) & ":End_picture2" & vbCrLf & "Begin_picture3:" & top_pic(3) & ":End_picture3" & vbCrLf & "Begin_picture4:" & top_pic(4) & ":End_picture4" & vbCrLf & "Begin_picture5:" & top_pic(5) & ":End_picture5" & vbCrLf & "Begin_picture6:" & top_pic(6) & ":End_picture6" & vbCrLf & "Begin_picture7:" & top_pic(7) & ":End_picture7" & vbCrLf & "Begin_picture8:" & top_pic(8) & ":End_picture8" & vbCrLf & "Begin_picture9:" & top_pic(9) & ":End_picture9" & vbCrLf & vbCrLf & "Begin_Default_picture1:" & top_pic(1) & ":End_Default_picture1" & vbCrLf & "Begin_Default_picture2:" & top_pic(2) & ":End_Default_picture2" & vbCrLf & "Begin_Default_picture3:" & top_pic(3) & ":End_Default_picture3" & vbCrLf & "Begin_Default_picture4:" & top_pic(4) & ":End_Default_picture4" & vbCrLf & "Begin_Default_picture5:" & top_pic(5) & ":End_Default_picture5" & vbCrLf & "Begin_Default_picture6:" & top_pic(6) & ":End_Default_picture6" & vbCrLf & "Begin_Default_picture7:" & top_pic(7) & ":End_Default_picture7" & vbCrLf & "Begin_Default_picture8:" & top_pic(8) & ":End_Default_picture8" & vbCrLf & "Begin_Default_picture9:" & top_pic(9) & ":End_Default_picture9" & vbCrLf)
         End If
     End Sub
