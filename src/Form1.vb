@@ -11,6 +11,10 @@ Public Class Form1
     Private Black As Integer = Rows * Rows
     Private pic(100) As PictureBox
     ''' <summary>
+    ''' The blank box's picture, loaded at the first move and shared by every move after it.
+    ''' </summary>
+    Private imgNone As Image
+    ''' <summary>
     ''' ch(i) is the tile number shown in box i; the picture is solved when ch(i) = i for 1 to 9.
     ''' Index 0 is unused.
     ''' </summary>
@@ -126,7 +130,8 @@ Public Class Form1
         pic(Black).BackColor = Color.Transparent
         pic(i).BackColor = Color.Black
         ' The file must exist under Puzzle_Pictures, or the Bitmap constructor throws.
-        pic(i).Image = New Bitmap(My.Application.Info.DirectoryPath & "\Puzzle_Pictures\none.png")
+        If imgNone Is Nothing Then imgNone = New Bitmap(My.Application.Info.DirectoryPath & "\Puzzle_Pictures\none.png")
+        pic(i).Image = imgNone
 
         Dim temp As Integer
 
@@ -618,8 +623,9 @@ Public Class Form1
 
             save &= "Black_Begin:" & Black & ":Black_End" & vbCrLf
 
-            ' The file is named after the local date and time, without zero padding. AppendAllText
-            ' creates the file but not the Puzzle_Saves folder.
+            ' The file is named after the local date and time, without zero padding. The
+            ' Puzzle_Saves folder is made first where it is missing.
+            Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\Puzzle_Saves")
             File.AppendAllText(My.Application.Info.DirectoryPath & "\Puzzle_Saves\" & Now.Year & "_" & Now.Month & "_" & Now.Day & "_" & Now.TimeOfDay.Hours & "_" & Now.Minute & "_" & Now.Second & ".Puzzle", save)
 
         End If
@@ -639,15 +645,16 @@ Public Class Form1
 
         Try
 
-            ' Any failure while loading is swallowed. Fields already read before the failure, such
-            ' as time and ch, stay changed.
+            ' A failure while loading is reported. The picture is read first, so a moved or
+            ' damaged picture leaves the game as it was; fields read before a later failure stay
+            ' changed.
             Dim load_file_txt As String = File.ReadAllText(OpenFileDialog1.FileName)
+
+            Help_Picture.Image = New Bitmap(Dialog1.get_val(load_file_txt, "Begin_Source:", ":End_Source").ToString)
 
             time = Dialog1.get_val(load_file_txt, "Begin_Time:", ":End_Time")
 
             Refrech_Label1()
-
-            Help_Picture.Image = New Bitmap(Dialog1.get_val(load_file_txt, "Begin_Source:", ":End_Source").ToString)
 
             For i = 1 To 9
 
@@ -682,6 +689,8 @@ Public Class Form1
 
 
         Catch ex As Exception
+
+            MsgBox("The game could not be loaded: " & ex.Message, MsgBoxStyle.Exclamation)
 
         End Try
 
