@@ -71,6 +71,8 @@ Public Class Form2
                         PuzzleBoard.QuadroSceltoVal = PuzzleBoard.MyArray(lp * Nm + cp)
                         'imposto la pic. come ”da Attivare”
                         PuzzleBoard.primo = False
+                        nuovaPen.Dispose()
+                        GrMouse.Dispose()
                         Return
                     Else
                         'Secondo Clic
@@ -109,16 +111,16 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Nm is set after the cut, so this board keeps the previous size. The value 2 applies to later
-    ''' clicks, cuts and prints.
+    ''' Nm is set before the cut, as in Menu2_Click, so the board and later clicks, cuts and prints
+    ''' all use 2.
     ''' </summary>
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         Dim g As Graphics
         g = Me.CreateGraphics
+        Nm = 2
         PuzzleBoard.Dai_Puzzle(g, Im, M_color, Nm)
         PuzzleBoard.Redraw(g, Im, M_color, Nm)
         g.Dispose()
-        Nm = 2
     End Sub
 
     ''' <summary>
@@ -136,8 +138,8 @@ Public Class Form2
             EmbImage = Im
             PuzzleBoard.Dai_Puzzle(G, Im, M_color, Nm)
             PuzzleBoard.Redraw(G, Im, M_color, Nm)
-            G.Dispose()
         End If
+        G.Dispose()
     End Sub
 
     ''' <summary>
@@ -243,10 +245,10 @@ Public Class Form2
         Dim height As Integer = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
         Dim width As Integer = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
         Dim x As Integer = ps.Margins.Left
-        Dim y As Integer = ps.Margins.Left
+        Dim y As Integer = ps.Margins.Top
         Dim Center_x As Integer
         Dim Center_y As Integer
-        x = ps.Margins.Top
+        x = ps.Margins.Left
         ps.Landscape = True
         Dim rect As New RectangleF(x, y, width, height)
         Dim Quadrati As Integer = (Me.Nm * Me.Nm)

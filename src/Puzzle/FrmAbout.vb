@@ -53,6 +53,7 @@ Namespace Puzzle.Puzzle
 			' Ridisegna il titolo con un lieve spostamento
 			g.DrawString(Testo, Font, Pennello2, StartX - 2, StartY - 2)
 
+			Font.Dispose()
 			Font = New Font("Times New Roman", 14)
 
 			' Misura la lunghezza del testo
@@ -66,6 +67,7 @@ Namespace Puzzle.Puzzle
 
 			g.DrawString(Testo2, Font, Pennello1, StartX, StartY)
 
+			Font.Dispose()
 			Font = New Font("Times New Roman", 24)
 
 			Size = g.MeasureString(Testo3, Font)
@@ -81,6 +83,7 @@ Namespace Puzzle.Puzzle
 			'ombra rossa
 			g.DrawString(Testo3, Font, Pennello2, StartX - 1, StartY - 1)
 
+			Font.Dispose()
 			g.Dispose()
 		End Sub
 

@@ -95,6 +95,7 @@ Namespace Puzzle.Puzzle
 					Dim g As Graphics = Graphics.FromImage(f)
 
 					g.DrawImage(Im, 0, 0, rec(i, j), GraphicsUnit.Pixel)
+					g.Dispose()
 					MyBitmap(i * n + j) = f
 					' Identity order leaves the board solved. RiM is False, so scambio plays no
 					' applause until Ridisegna shuffles.
@@ -178,6 +179,8 @@ Namespace Puzzle.Puzzle
 				h.DrawString((t + 1).ToString(), Font, Pennello2, StartX, StartY)
 			Next
 
+			pen_grig.Dispose()
+			Font.Dispose()
 			Return True
 		End Function
 
