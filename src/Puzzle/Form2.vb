@@ -248,7 +248,6 @@ Public Class Form2
         Dim y As Integer = ps.Margins.Top
         Dim Center_x As Integer
         Dim Center_y As Integer
-        x = ps.Margins.Left
         ps.Landscape = True
         Dim rect As New RectangleF(x, y, width, height)
         Dim Quadrati As Integer = (Me.Nm * Me.Nm)
