@@ -5,6 +5,9 @@ Imports System.IO.File
 Imports System.IO.Directory
 Imports System.Drawing.Rectangle
 Imports MyDlls.PlayerDLL
+Imports System.ComponentModel
+Imports System.Math
+Imports Microsoft.Win32
 Namespace Puzzle
 Partial Public Class frmMain
     'Form is used for normal game or free game

@@ -14,10 +14,6 @@ Namespace Puzzle
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     '************************************
     Private Sub CloseLevelFinished(ByVal iTotalScore As Integer)
         panLevelFinished.Visible = False
