@@ -99,8 +99,6 @@ Partial Public Class frmMain
 
 
     Public Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
-        Dim imgStartButtonIcon As Image
-
         If lstGameLevels.Items.Count < 1 Then
             MsgBox("You must select a level before stating a new game !", MsgBoxStyle.Information + MsgBoxStyle.OKOnly)
             Exit Sub
@@ -194,7 +192,6 @@ Partial Public Class frmMain
             obj.SubItems.Item(2).Text = "NO"
         Next
 
-        imgStartButtonIcon = btnStart.Image
         ToolTip1.SetToolTip(btnStart, "Stop current game")
 
         NextLevel()
@@ -202,8 +199,7 @@ Partial Public Class frmMain
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         If bInGame = True Then
-            ' 7 is MsgBoxResult.No.
-            If MsgBox("Are you sure you want to stop current game and exit ?", MsgBoxStyle.YesNo, "Exit game") = 7 Then
+            If MsgBox("Are you sure you want to stop current game and exit ?", MsgBoxStyle.YesNo, "Exit game") = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
@@ -307,7 +303,7 @@ Partial Public Class frmMain
         End If
 
 
-        If MsgBox("Are you sure you want to delete " & lstGameLevels.SelectedItems.Count & " levels from the list ?", MsgBoxStyle.YesNo, "Delete level/s") = 7 Then
+        If MsgBox("Are you sure you want to delete " & lstGameLevels.SelectedItems.Count & " levels from the list ?", MsgBoxStyle.YesNo, "Delete level/s") = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -331,7 +327,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If MsgBox("Are you sure you want to clear the list and start a new one ?", MsgBoxStyle.YesNo, "New list") = 7 Then
+        If MsgBox("Are you sure you want to clear the list and start a new one ?", MsgBoxStyle.YesNo, "New list") = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -373,7 +369,7 @@ Partial Public Class frmMain
 
         iResult = MsgBox("Are you sure you want to stop playing ?", MsgBoxStyle.YesNo, "Stop playing")
 
-        If iResult = 7 Then
+        If iResult = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -389,15 +385,15 @@ Partial Public Class frmMain
 
         panMenu.Width = 880
         panMenu.Height = 648
-        panMenu.Left = OBJfrmMain.Width / 2 - panMenu.Width / 2
-        panMenu.Top = OBJfrmMain.Height / 2 - panMenu.Height / 2 - 48
+        panMenu.Left = objfrmMain.Width / 2 - panMenu.Width / 2
+        panMenu.Top = objfrmMain.Height / 2 - panMenu.Height / 2 - 48
 
         btnExit.Left = Me.Width - btnExit.Width - 8
         btnExit.Top = 8
         panMenu.Visible = True
 
-        panLevelFinished.Left = OBJfrmMain.Width / 2 - panLevelFinished.Width / 2
-        panLevelFinished.Top = OBJfrmMain.Height / 2 - panLevelFinished.Height / 2
+        panLevelFinished.Left = objfrmMain.Width / 2 - panLevelFinished.Width / 2
+        panLevelFinished.Top = objfrmMain.Height / 2 - panLevelFinished.Height / 2
 
         lblCopyrights.Left = panMenu.Left
         lblCopyrights.Top = panMenu.Top + panMenu.Height + 8
@@ -495,7 +491,7 @@ Partial Public Class frmMain
         picPreview.Image = Image.FromFile(lstGameLevels.FocusedItem.SubItems.Item(1).Text)
     End Sub
 
-    Private Sub lblCurrentFolder_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCurrentFolder.KeyDown
+    Private Sub txtCurrentFolder_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCurrentFolder.KeyDown
         If e.KeyCode = Keys.Enter Then
             If Directory.Exists(txtCurrentFolder.Text) = True Then
                 sCurrentFolder = txtCurrentFolder.Text
@@ -581,7 +577,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If MsgBox("Are you sure you want to remove " & lstPlaylist.SelectedItems.Count & " songs ?", MsgBoxStyle.YesNo, "Remove a mediafile from list") = 7 Then
+        If MsgBox("Are you sure you want to remove " & lstPlaylist.SelectedItems.Count & " songs ?", MsgBoxStyle.YesNo, "Remove a mediafile from list") = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -630,7 +626,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnClearHOF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearHOF.Click
-        If MsgBox("Are you sure you want to clear the Hall of Fame ?", MsgBoxStyle.YesNo, "Clear Hall of Fame") = 7 Then
+        If MsgBox("Are you sure you want to clear the Hall of Fame ?", MsgBoxStyle.YesNo, "Clear Hall of Fame") = MsgBoxResult.No Then
             Exit Sub
         End If
 

@@ -89,8 +89,6 @@ Partial Public Class frmMain
         ' their bitmaps be reclaimed sooner.
         System.GC.Collect()
 
-        Dim img As Image = btnStart.Image
-
         objfrmMain.BringToFront()
     End Sub
 
@@ -280,7 +278,7 @@ Partial Public Class frmMain
 
         ' Splits seconds into m:ss. For example, 125 becomes "2:05" through the padded branch.
         iMinutes = CInt(Math.Floor(iLevelTimer / 60))
-        iSeconds = CInt(iLevelTimer Mod 60)
+        iSeconds = iLevelTimer Mod 60
         If iSeconds < 10 Then
             stpanTimeLeft.Text = iMinutes & ":0" & iSeconds
         Else
