@@ -27,27 +27,27 @@ ByVal dwFlags As Integer) As Integer
   'Sound files may be identified by name, filename, or registry entry,
   ' depending on the specified flags. The maximum length, including the 
   ' null terminator, is 256 characters.
-  Public Const SND_FILENAME As Long = &H20000
+  Public Const SND_FILENAME As Integer = &H20000
   'The sound is a pointer to an in-memory waveform sound.
-  Public Const SND_MEMORY As Long = &H4
+  Public Const SND_MEMORY As Integer = &H4
   'Stops currently playing waveform sounds.
-  Public Const SND_PURGE As Long = &H40
+  Public Const SND_PURGE As Integer = &H40
   'If the specified sound cannot be found, the function returns
   ' immediately without playing a default sound.
-  Public Const SND_NODEFAULT As Long = &H2
+  Public Const SND_NODEFAULT As Integer = &H2
   'The sound event specified by the identifier is an alias for a sound
   ' event. Specifically, the function searches the registry for a 
   ' string value with this alias name. If it finds a string value with 
   ' this name, it plays the specified sound. If it does not find a string
   ' value with this name, it uses the name as a filename and plays the 
   ' specified file.
-  Public Const SND_ALIAS As Long = &H10000
+  Public Const SND_ALIAS As Integer = &H10000
   'The sound is played asynchronously and the function returns immediately
   ' after beginning the sound.
-  Public Const SND_ASYNC As Long = &H1
+  Public Const SND_ASYNC As Integer = &H1
   'The application must specify an hmodule handle of the module whose 
   'executable file contains the resource.
-  Public Const SND_RESOURCE As Long = &H40004
+  Public Const SND_RESOURCE As Integer = &H40004
 
 End Class
 

@@ -62,8 +62,6 @@ Namespace Puzzle.Puzzle
 
 		Public Sub Dai_Puzzle(ByVal h As Graphics, ByVal Im As Bitmap, ByVal P_color As Color, ByVal n As Integer)
 			Dim i, j As Integer
-			Dim Coord As Color
-			Dim ScaleF As Double = 1
 
 
 			' Controlla se è attivo un Flag e in caso capovolge l'immagine
@@ -103,17 +101,16 @@ Namespace Puzzle.Puzzle
 				Next
 			Next
 
-			Coord = P_color
 			primo = True	'segna che puoi iniziare a scegliere
 			RiM = False		'resetta la variabile algoritmo
 		End Sub
 
 		Public Sub Ridisegna(ByVal h As Graphics, ByVal Im As Image, ByVal P_color As Color, ByVal n As Integer)
 			primo = True
-			Dim i, j, t, u As Integer
+			Dim i, t, u As Integer
 			Dim arr(24) As Integer		 ' array di controllo
 
-			Dim MaxD As Integer = CInt(n * n)   ' dimensione del player
+			Dim MaxD As Integer = n * n   ' dimensione del player
 			Randomize()
 			For i = 0 To MaxD - 1
 				arr(i) = 0
@@ -200,7 +197,7 @@ Namespace Puzzle.Puzzle
 		End Function
 
 		Public Sub scambio(ByVal h As Graphics, ByVal Im As Image, ByVal P_color As Color, ByVal n As Integer)
-			Dim t, v As Integer
+			Dim t As Integer
 
 			Redraw(h, Im, P_color, n) 'ridisegna il tutto svolgendo eventuali scambi
 			primo = True ' se il primo clic + OK e poi va avanti
@@ -215,11 +212,9 @@ Namespace Puzzle.Puzzle
 			If solved >= n * n And RiM = True Then
 
 				Dim Filename As String = "Files\applause.wav"
-				Dim test As WinRes = New WinRes
-				' 131073 is &H20001, which is SND_FILENAME plus SND_ASYNC: the path is read as a
-				' file and the call returns at once. Passing a String selects the ByRef String
-				' overload.
-				test.PlaySound(Filename, IntPtr.Zero, 131073L)
+				' The path is read as a file and the call returns at once. Passing a String selects
+				' the ByRef String overload.
+				WinRes.PlaySound(Filename, IntPtr.Zero, WinRes.SND_FILENAME Or WinRes.SND_ASYNC)
 				MsgBox("Puzzle terminato!", MsgBoxStyle.OkOnly)
 				RiM = False
 			End If
