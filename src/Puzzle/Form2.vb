@@ -50,8 +50,7 @@ Public Class Form2
         Dim Primo As Boolean = True
         Dim GrMouse As System.Drawing.Graphics = Me.CreateGraphics()
         Dim lp, cp As Integer
-        Dim MousePosition As New Point(e.X, e.Y)
-        Dim TmpPoint As Point = MousePosition
+        Dim TmpPoint As New Point(e.X, e.Y)
         Dim nuovaPen As Pen
         'Individuazione quadrato su cui è stato effettuato il click
         For lp = 0 To Nm - 1
@@ -242,15 +241,10 @@ Public Class Form2
         Randomize()
         Dim ps As PageSettings = pdoc.DefaultPageSettings
         ' PaperSize and Margins are in hundredths of an inch.
-        Dim height As Integer = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
-        Dim width As Integer = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
-        Dim x As Integer = ps.Margins.Left
         Dim y As Integer = ps.Margins.Top
         Dim Center_x As Integer
         Dim Center_y As Integer
         ps.Landscape = True
-        Dim rect As New RectangleF(x, y, width, height)
-        Dim Quadrati As Integer = (Me.Nm * Me.Nm)
 
         Dim lu As Integer = PuzzleBoard.NormIm.Width
         Dim ha As Integer = PuzzleBoard.NormIm.Height
@@ -378,8 +372,8 @@ Public Class Form2
     End Sub
 
     Private Sub MenuItem23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem23.Click
-        Dim g As FrmAbout = New FrmAbout
-        g.ShowDialog(Me.Owner)
+        Dim About As FrmAbout = New FrmAbout
+        About.ShowDialog(Me.Owner)
     End Sub
 
     Private Sub MenuItem25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem25.Click

@@ -42,7 +42,7 @@ Namespace Puzzle.Puzzle
 			Size = g.MeasureString(Testo, Font)
 
 			' Ricava le coordinate x e y
-			StartX = CSng(Me.Width / 2 - (CLng(CSng(Size.Width))) / 2)
+			StartX = CSng(Me.Width / 2 - (CLng(Size.Width)) / 2)
 			' The title sits 25 pixels above the top third. The next two lines go 50 and then 30
 			' pixels lower.
 			StartY = CSng(Me.Height / 3 - 25)
@@ -60,7 +60,7 @@ Namespace Puzzle.Puzzle
 			Size = g.MeasureString(Testo2, Font)
 
 			' Ricava le coordinate x e y
-			StartX = CLng(Me.Width \ 2) - (CLng(CSng(Size.Width)) \ 2)
+			StartX = CLng(Me.Width \ 2) - (CLng(Size.Width) \ 2)
 
 			' Ridisegna sotto il testo iniziale
 			StartY += 50
@@ -72,7 +72,7 @@ Namespace Puzzle.Puzzle
 
 			Size = g.MeasureString(Testo3, Font)
 
-			StartX = CLng(Me.Width \ 2) - (CLng(CSng(Size.Width)) \ 2)
+			StartX = CLng(Me.Width \ 2) - (CLng(Size.Width) \ 2)
 
 			StartY += 30
 
