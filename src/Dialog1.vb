@@ -178,17 +178,17 @@ Public Class Dialog1
 
     ''' <summary>
     ''' Returns the text between the first fromstr and the first tostr in str. InStr is 1-based, so
-    ''' the start is ii + fromstr.Length - 1 and the length works out to ll - ii - fromstr.Length.
-    ''' With "Begin_picture1:C:\a.jpg:End_picture1", ii = 1 and ll = 24, giving start 15 and length
-    ''' 8, which is "C:\a.jpg". A marker that is not found makes Substring throw, and the function
-    ''' then returns Nothing.
+    ''' the start is from_pos + fromstr.Length - 1 and the length works out to to_pos - from_pos -
+    ''' fromstr.Length. With "Begin_picture1:C:\a.jpg:End_picture1", from_pos = 1 and to_pos = 24,
+    ''' giving start 15 and length 8, which is "C:\a.jpg". A marker that is not found makes
+    ''' Substring throw, and the function then returns Nothing.
     ''' </summary>
     Function get_val(ByVal str As String, ByVal fromstr As String, ByVal tostr As String)
-        Dim ii, ll As String
-        ii = InStr(str, fromstr)
-        ll = InStr(str, tostr)
+        Dim from_pos, to_pos As Integer
+        from_pos = InStr(str, fromstr)
+        to_pos = InStr(str, tostr)
         Try
-            get_val = str.Substring(ii + fromstr.Length - 1, str.Length - (ii + fromstr.Length + (str.Length - ll)))
+            get_val = str.Substring(from_pos + fromstr.Length - 1, str.Length - (from_pos + fromstr.Length + (str.Length - to_pos)))
         Catch ex As Exception
         End Try
     End Function

@@ -22,7 +22,7 @@ Public Class Form1
     ''' <summary>
     ''' Number of random slides made by each shuffle.
     ''' </summary>
-    Const x As Integer = 100
+    Const shuffle_moves As Integer = 100
 
 
     ''' <summary>
@@ -64,7 +64,7 @@ Public Class Form1
 
         ' The board is mixed only by legal slides from the solved state, so every shuffle can be
         ' solved.
-        For i = 1 To x
+        For i = 1 To shuffle_moves
 
             shuffleing = True
             moved = False
@@ -413,12 +413,12 @@ Public Class Form1
 
     End Sub
 
-    Dim ii As Integer = 0
+    Dim size_changes As Integer = 0
 
     Private Sub Form1_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
 
         ' The first SizeChanged is skipped because pic() is filled only by Load_pic in Form1_Load.
-        If ii >= 1 Then
+        If size_changes >= 1 Then
 
 
             For i = 1 To 9
@@ -440,7 +440,7 @@ Public Class Form1
 
         End If
 
-        ii += 1
+        size_changes += 1
 
     End Sub
 
